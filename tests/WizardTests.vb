@@ -1,0 +1,47 @@
+' The tests open forms and change the working directory, so they run one at a time.
+<Assembly: Xunit.v3.Parallelization(Mode:=Xunit.Sdk.ParallelMode.None)>
+
+''' <summary>
+''' Drives FormMain as a user would, through its buttons, with the pages it creates itself.
+''' </summary>
+Public Class WizardTests
+
+    Private Shared Function OpenWizard() As FormMain
+        Dim wizard As New FormMain
+        wizard.Show()
+        Application.DoEvents()
+        Return wizard
+    End Function
+
+    <Fact>
+    Public Sub WelcomeNextAndBack()
+        Using wizard As FormMain = OpenWizard()
+            Assert.Equal(FFXIResource.WINTITLE, wizard.Text)
+            Assert.Equal(FFXIResource.NEXTBUTTON, wizard.NextButton.Text)
+            Assert.Equal(FFXIResource.CANCELBUTTON, wizard.canButton.Text)
+            Assert.Equal(FFXIResource.BACKBUTTON, wizard.backButton.Text)
+            Assert.False(wizard.backButton.Visible)
+            Dim welcome As ucWelcome = Assert.IsType(Of ucWelcome)(wizard.currUC)
+            Assert.Equal(FFXIResource.SYSINFOBUTTON, welcome.sysinfoButton.Text)
+
+            wizard.NextButton.PerformClick()
+            Application.DoEvents()
+            Dim features As ucFeatures = Assert.IsType(Of ucFeatures)(wizard.currUC)
+            Assert.Same(features, wizard.Controls(0))
+            Assert.Equal(New String() {FFXIResource.DIRECTX81, FFXIResource.PLAYONLINE, FFXIResource.FINALFANTASYXI,
+                FFXIResource.FINALFANTASYXIZILART, FFXIResource.FINALFANTASYXIPROMATHIA, FFXIResource.FINALFANTASYXITREASURES,
+                FFXIResource.FINALFANTASYXIWINGS, FFXIResource.FINALFANTASYXISEEKERS},
+                features.feaCheckedListBox1.Items.Cast(Of String)().ToArray())
+            Assert.Equal(FFXIResource.NEXTBUTTON1, wizard.NextButton.Text)
+            Assert.True(wizard.backButton.Visible)
+            Assert.False(welcome.sysinfoButton.Enabled)
+
+            wizard.backButton.PerformClick()
+            Application.DoEvents()
+            Assert.Same(welcome, wizard.currUC)
+            Assert.Same(welcome, wizard.Controls(0))
+            Assert.Equal(FFXIResource.NEXTBUTTON, wizard.NextButton.Text)
+            Assert.True(welcome.sysinfoButton.Enabled)
+        End Using
+    End Sub
+End Class

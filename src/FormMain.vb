@@ -249,9 +249,10 @@ Public Class FormMain
 
     Private Sub LaunchSetup(ByVal feature As Integer)
 
-        ' Paths in arrFeatureList start with "\" and are relative to the exe folder. For example,
+        ' Paths in arrFeatureList start with "\" and are relative to the exe folder, which
+        ' Application.StartupPath gives without a trailing separator. For example,
         ' "C:\Setup" + "\extracted\INST1\setup.exe".
-        Dim strExePath As String = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf("\")) + arrFeatureList.Item(feature)
+        Dim strExePath As String = Application.StartupPath + arrFeatureList.Item(feature)
         ' Counted before Start, so Process1_Exited reads setupCount as the next index.
         setupCount = setupCount + 1
 
@@ -382,7 +383,7 @@ Public Class FormMain
 
     Private Sub CleanupWorkFolder()
 
-        Dim CurrDirectory As String = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf("\"))
+        Dim CurrDirectory As String = Application.StartupPath
         ' Release the process handle before deleting the folders it ran from.
         If Not Me.Process1 Is Nothing Then
             Me.Process1.Dispose()

@@ -1,17 +1,4 @@
-' The tests open forms and change the working directory, so they run one at a time.
-<Assembly: Xunit.v3.Parallelization(Mode:=Xunit.Sdk.ParallelMode.None)>
-
-''' <summary>
-''' Drives FormMain as a user would, through its buttons, with the pages it creates itself.
-''' </summary>
 Public Class WizardTests
-
-    Private Shared Function OpenWizard() As FormMain
-        Dim wizard As New FormMain
-        wizard.Show()
-        Application.DoEvents()
-        Return wizard
-    End Function
 
     <Fact>
     Public Sub WelcomeNextAndBack()

@@ -307,8 +307,8 @@ Public Class FormMain
 
         If rGKey Is Nothing Then
             ' Set the checkbox to be checked if the directory doesn't exist.
-            myTempUCList.feaCheckedListBox1.SetItemChecked(0, True)
             myTempUCList.CalcSpace(0)
+            myTempUCList.feaCheckedListBox1.SetItemChecked(0, True)
 
         End If
 

@@ -8,6 +8,11 @@ Public Class ucWelcome
         PopulateUI()
     End Sub
 
+    ' Shows the computer's system information before setup starts.
+    Private Sub sysinfoButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sysinfoButton.Click
+        Process.Start("msinfo32.exe")
+    End Sub
+
     Private Sub PopulateUI()
         welLabel1.Text = My.Resources.FFXIResource.WELCOMELABEL1
         welLabel2.Text = My.Resources.FFXIResource.WELCOMELABEL2

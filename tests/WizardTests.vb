@@ -31,4 +31,25 @@ Public Class WizardTests
             Assert.True(welcome.sysinfoButton.Enabled)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SystemInformationStartsMsinfo32()
+        Dim tools As String = IO.Path.Combine(Application.StartupPath, "tools")
+        Dim trace As String = IO.Path.Combine(Application.StartupPath, "msinfo32.trace")
+        IO.Directory.CreateDirectory(tools)
+        IO.File.Delete(trace)
+        IO.File.WriteAllText(IO.Path.Combine(tools, "msinfo32.exe"), "#!/bin/sh" + vbLf + "touch '" + trace + "'" + vbLf)
+        Process.Start("chmod", "+x " + IO.Path.Combine(tools, "msinfo32.exe")).WaitForExit()
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", tools + IO.Path.PathSeparator + path)
+        Try
+            Using wizard As FormMain = OpenWizard()
+                CType(wizard.currUC, ucWelcome).sysinfoButton.PerformClick()
+                PumpUntil(Function() IO.File.Exists(trace), 10)
+                Assert.True(IO.File.Exists(trace))
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+    End Sub
 End Class

@@ -55,6 +55,7 @@ Friend Module Wizard
                 Sub()
                     For Each box As Form In Application.OpenForms
                         If TypeOf box IsNot FormMain Then
+                            ' Mono's message box form draws its message, kept in msgbox_text.
                             Dim message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                             shown = New String() {box.Text, message.GetValue(box)}
                             box.Close()

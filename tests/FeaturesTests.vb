@@ -14,13 +14,6 @@ Public Class FeaturesTests
 
     <Fact>
     Public Sub PreselectionSkipsInstalledDirectX()
-        Using wizard As FormMain = OpenWizard()
-            wizard.NextButton.PerformClick()
-            Dim features As ucFeatures = wizard.currUC
-            Assert.Equal(8, features.feaCheckedListBox1.CheckedIndices.Count)
-            Assert.Equal(FFXIResource.FEATURESLABEL5 + " 9.99GB", features.feaLabel5.Text)
-        End Using
-
         Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Microsoft\DirectX").Close()
         Try
             Using wizard As FormMain = OpenWizard()
@@ -36,10 +29,13 @@ Public Class FeaturesTests
     End Sub
 
     <Fact>
-    Public Sub SpaceLabelFollowsClicks()
+    Public Sub PreselectionAndClicksSetSpaceLabel()
         Using wizard As FormMain = OpenWizard()
             wizard.NextButton.PerformClick()
             Dim features As ucFeatures = wizard.currUC
+            ' Nothing is installed here, so all eight are preselected and counted.
+            Assert.Equal(8, features.feaCheckedListBox1.CheckedIndices.Count)
+            Assert.Equal(FFXIResource.FEATURESLABEL5 + " 9.99GB", features.feaLabel5.Text)
 
             ClickItem(features, 2)
             Assert.Equal(FFXIResource.FEATURESLABEL5 + " 5.29GB", features.feaLabel5.Text)

@@ -10,7 +10,13 @@ Friend Module Wizard
     Friend Function OpenWizard() As FormMain
         Dim form As New FormMain
         form.Show()
-        Application.DoEvents()
+        ' Cancel and a failed installer end the program with Application.Exit, which posts quit
+        ' messages for Application.Run. The tests run none, so those stay queued and would end the
+        ' next MsgBox at once. DoEvents stops at each one, so pump until a call queued behind them
+        ' has run.
+        Dim reached As Boolean = False
+        form.BeginInvoke(New MethodInvoker(Sub() reached = True))
+        PumpUntil(Function() reached, 10)
         Return form
     End Function
 

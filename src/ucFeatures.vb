@@ -12,12 +12,27 @@ Public Class ucFeatures
     ''' </summary>
     Public totalBytes As Double
 
+    ''' <summary>
+    ''' Set while the space bar toggles an item, so that the ItemCheck it raises counts the item.
+    ''' </summary>
+    Private spaceToggle As Boolean
+
     Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles feaLabel3.Click
     End Sub
-    Private Sub CheckedListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles feaCheckedListBox1.Click
-        ' SelectedIndex is -1 when no item is selected. In that case no Case matches, and only the
-        ' label is redrawn.
-        CalcSpace(feaCheckedListBox1.SelectedIndex)
+    Private Sub CheckedListBox1_Click(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles feaCheckedListBox1.MouseClick
+        ' IndexFromPoint is -1 when the click is on no item, such as below the last one, which
+        ' toggles nothing. In that case no Case matches, and only the label is redrawn.
+        CalcSpace(feaCheckedListBox1.IndexFromPoint(e.Location))
+    End Sub
+    Private Sub feaCheckedListBox1_KeyPress(ByVal sender As System.Object, ByVal e As KeyPressEventArgs) Handles feaCheckedListBox1.KeyPress
+        ' The space bar toggles the focused item after this event, and raises no Click.
+        spaceToggle = (e.KeyChar = " "c)
+    End Sub
+    Private Sub feaCheckedListBox1_ItemCheck(ByVal sender As System.Object, ByVal e As ItemCheckEventArgs) Handles feaCheckedListBox1.ItemCheck
+        If spaceToggle Then
+            spaceToggle = False
+            CalcSpace(e.Index)
+        End If
     End Sub
     Private Sub ucFeatures_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PopulateUI()
@@ -134,65 +149,65 @@ Public Class ucFeatures
         feaCheckedListBox1.Items(7) = FFXIResource.FINALFANTASYXISEEKERS
     End Sub
 
-    Private Sub feaCheckedListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles feaCheckedListBox1.DoubleClick
-        CalcSpaceOnDoubleClick(feaCheckedListBox1.SelectedIndex)
+    Private Sub feaCheckedListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles feaCheckedListBox1.MouseDoubleClick
+        CalcSpaceOnDoubleClick(feaCheckedListBox1.IndexFromPoint(e.Location))
     End Sub
     Public Sub CalcSpaceOnDoubleClick(ByVal idx)
         Select Case idx
             Case 0
                 Dim cState = feaCheckedListBox1.GetItemCheckState(0)
-                ' This reverses CalcSpace: Checked is read as the state after the double-click, so
-                ' the item's size is added.
-                If cState = CheckState.Checked Then
+                ' The list raises the double-click before it toggles the item a second time, so
+                ' Unchecked is read as the state before that toggle, and the item's size is added.
+                If cState = CheckState.Unchecked Then
                     totalBytes += 26500000
                 Else
                     totalBytes -= 26500000
                 End If
             Case 1
                 Dim cState = feaCheckedListBox1.GetItemCheckState(1)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 350000000
                 Else
                     totalBytes -= 350000000
                 End If
             Case 2
                 Dim cState = feaCheckedListBox1.GetItemCheckState(2)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 4700000000
                 Else
                     totalBytes -= 4700000000
                 End If
             Case 3
                 Dim cState = feaCheckedListBox1.GetItemCheckState(3)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 1200000000
                 Else
                     totalBytes -= 1200000000
                 End If
             Case 4
                 Dim cState = feaCheckedListBox1.GetItemCheckState(4)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 1300000000
                 Else
                     totalBytes -= 1300000000
                 End If
             Case 5
                 Dim cState = feaCheckedListBox1.GetItemCheckState(5)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 1100000000
                 Else
                     totalBytes -= 1100000000
                 End If
             Case 6
                 Dim cState = feaCheckedListBox1.GetItemCheckState(6)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 1000000000
                 Else
                     totalBytes -= 1000000000
                 End If
             Case 7
                 Dim cState = feaCheckedListBox1.GetItemCheckState(7)
-                If cState = CheckState.Checked Then
+                If cState = CheckState.Unchecked Then
                     totalBytes += 315000000
                 Else
                     totalBytes -= 315000000

@@ -3,13 +3,18 @@
 ''' </summary>
 Public Class FeaturesTests
 
-    ' What a click on an item does: the list raises Click, which CalcSpace handles with the state
-    ' from before the click, and then CheckOnClick toggles the item.
-    Private Shared Sub ClickItem(ByVal features As ucFeatures, ByVal index As Integer)
+    ' A press and release of the left button at a point of the list, through the list's own mouse
+    ' handling: it raises Click, or DoubleClick for the second click, and then toggles the item
+    ' under the pointer.
+    Private Shared Sub ClickAt(ByVal list As CheckedListBox, ByVal where As Point, Optional ByVal clicks As Integer = 1)
+        For Each handler As String In New String() {"OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {New MouseEventArgs(MouseButtons.Left, clicks, where.X, where.Y, 0)})
+        Next
+    End Sub
+
+    Private Shared Sub ClickItem(ByVal features As ucFeatures, ByVal index As Integer, Optional ByVal clicks As Integer = 1)
         Dim list As CheckedListBox = features.feaCheckedListBox1
-        list.SelectedIndex = index
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {EventArgs.Empty})
-        list.SetItemChecked(index, Not list.GetItemChecked(index))
+        ClickAt(list, list.GetItemRectangle(index).Location + New Size(20, 2), clicks)
     End Sub
 
     <Fact>
@@ -51,13 +56,34 @@ Public Class FeaturesTests
             ClickItem(features, 0)
             Assert.Equal(FFXIResource.FEATURESLABEL5 + " 0KB", features.feaLabel5.Text)
 
-            ' A double-click has toggled the item once more before its handler reads the state.
-            features.feaCheckedListBox1.SetItemChecked(1, True)
-            features.CalcSpaceOnDoubleClick(1)
-            Assert.Equal(FFXIResource.FEATURESLABEL5 + " 350MB", features.feaLabel5.Text)
-            features.feaCheckedListBox1.SetItemChecked(1, False)
-            features.CalcSpaceOnDoubleClick(1)
+            ' A double-click toggles the item twice, so it ends as it was.
+            ClickItem(features, 1)
+            ClickItem(features, 1, 2)
+            Assert.False(features.feaCheckedListBox1.GetItemChecked(1))
             Assert.Equal(FFXIResource.FEATURESLABEL5 + " 0KB", features.feaLabel5.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClicksBelowTheItemsAndTheSpaceBarKeepTheLabelRight()
+        Using wizard As FormMain = OpenWizard()
+            wizard.NextButton.PerformClick()
+            Dim features As ucFeatures = wizard.currUC
+            Dim list As CheckedListBox = features.feaCheckedListBox1
+            ClickItem(features, 2)
+
+            ' Below the last item nothing is toggled, though item 2 stays selected.
+            Dim below As New Point(20, list.GetItemRectangle(7).Bottom + 10)
+            For Each clicks As Integer In New Integer() {1, 2}
+                ClickAt(list, below, clicks)
+                Assert.Equal(7, list.CheckedIndices.Count)
+                Assert.Equal(FFXIResource.FEATURESLABEL5 + " 5.29GB", features.feaLabel5.Text)
+            Next
+
+            ' The space bar toggles the focused item, the one clicked last, with no Click.
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {New KeyPressEventArgs(" "c)})
+            Assert.True(list.GetItemChecked(2))
+            Assert.Equal(FFXIResource.FEATURESLABEL5 + " 9.99GB", features.feaLabel5.Text)
         End Using
     End Sub
 

@@ -310,6 +310,8 @@ Public Class FormMain
             myTempUCList.CalcSpace(0)
             myTempUCList.feaCheckedListBox1.SetItemChecked(0, True)
 
+        Else
+            rGKey.Close()
         End If
 
 
@@ -395,17 +397,15 @@ Public Class FormMain
         ' below.
         Environment.CurrentDirectory = CurrDirectory
 
-        ' The deletes run in sequence inside one Try, so the first failure silently skips all the
-        ' later ones.
-        Try
-            System.IO.Directory.Delete(CurrDirectory + "\de-DE", True)
-            System.IO.Directory.Delete(CurrDirectory + "\en-GB", True)
-            System.IO.Directory.Delete(CurrDirectory + "\fr-CA", True)
-            System.IO.Directory.Delete(CurrDirectory + "\fr-FR", True)
-            System.IO.Directory.Delete(CurrDirectory + "\ja-JP", True)
-            System.IO.Directory.Delete(CurrDirectory + "\extracted", True)
-        Catch ex As Exception
-        End Try
+        ' A delete that fails, for a folder that is missing or locked, is skipped, and the deletes
+        ' after it still run.
+        On Error Resume Next
+        System.IO.Directory.Delete(CurrDirectory + "\de-DE", True)
+        System.IO.Directory.Delete(CurrDirectory + "\en-GB", True)
+        System.IO.Directory.Delete(CurrDirectory + "\fr-CA", True)
+        System.IO.Directory.Delete(CurrDirectory + "\fr-FR", True)
+        System.IO.Directory.Delete(CurrDirectory + "\ja-JP", True)
+        System.IO.Directory.Delete(CurrDirectory + "\extracted", True)
 
 
     End Sub

@@ -21,13 +21,13 @@ Public Class CleanupTests
         Assert.All(WorkFolders, Sub(folder) Assert.False(IO.Directory.Exists(Beside(folder)), folder))
         Assert.Equal(Application.StartupPath, Environment.CurrentDirectory)
 
-        ' One Try holds the deletes, so a missing de-DE leaves all the others.
+        ' A missing de-DE is skipped, and the others are still deleted.
         For Each folder As String In WorkFolders.Skip(1)
             IO.Directory.CreateDirectory(Beside(folder))
         Next
         Using wizard As FormMain = OpenWizard()
             wizard.canButton.PerformClick()
         End Using
-        Assert.All(WorkFolders.Skip(1), Sub(folder) Assert.True(IO.Directory.Exists(Beside(folder)), folder))
+        Assert.All(WorkFolders, Sub(folder) Assert.False(IO.Directory.Exists(Beside(folder)), folder))
     End Sub
 End Class

@@ -3,12 +3,17 @@
 ''' </summary>
 Public Class FeaturesTests
 
+    ' Hands the list an input event through its own protected handler, as a real event would.
+    Private Shared Sub Send(ByVal list As CheckedListBox, ByVal handler As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {e})
+    End Sub
+
     ' A press and release of the left button at a point of the list, through the list's own mouse
     ' handling: it raises Click, or DoubleClick for the second click, and then toggles the item
     ' under the pointer.
     Private Shared Sub ClickAt(ByVal list As CheckedListBox, ByVal where As Point, Optional ByVal clicks As Integer = 1)
         For Each handler As String In New String() {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {New MouseEventArgs(MouseButtons.Left, clicks, where.X, where.Y, 0)})
+            Send(list, handler, New MouseEventArgs(MouseButtons.Left, clicks, where.X, where.Y, 0))
         Next
     End Sub
 
@@ -81,7 +86,7 @@ Public Class FeaturesTests
             Next
 
             ' The space bar toggles the focused item, the one clicked last, with no Click.
-            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, New Object() {New KeyPressEventArgs(" "c)})
+            Send(list, "OnKeyPress", New KeyPressEventArgs(" "c))
             Assert.True(list.GetItemChecked(2))
             Assert.Equal(FFXIResource.FEATURESLABEL5 + " 9.99GB", features.feaLabel5.Text)
         End Using

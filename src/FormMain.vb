@@ -12,7 +12,7 @@ Public Class FormMain
     Public setupCount As Integer
     Public setupSize As Double
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         arrFeatureList = New ArrayList
 
@@ -38,7 +38,7 @@ Public Class FormMain
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
+    Private Sub NextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
 
 
         If NextButton.Text = My.Resources.FFXIResource.NEXTBUTTON2 Then
@@ -130,7 +130,7 @@ Public Class FormMain
 
 
     ' Sub to Implement the Backbutton
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles backButton.Click
+    Private Sub backButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles backButton.Click
         If Not currUC.Tag Is Nothing Then
             backButton.Visible = False
             NextButton.Text = My.Resources.FFXIResource.NEXTBUTTON
@@ -222,7 +222,7 @@ Public Class FormMain
 
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles canButton.Click, canButton.Click
+    Private Sub canButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles canButton.Click
 
         ' Closing the main form ends the application because ShutdownStyle is AfterMainFormCloses.
         Me.Close()

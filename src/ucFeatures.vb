@@ -17,9 +17,9 @@ Public Class ucFeatures
     ''' </summary>
     Private spaceToggle As Boolean
 
-    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles feaLabel3.Click
+    Private Sub feaLabel3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles feaLabel3.Click
     End Sub
-    Private Sub CheckedListBox1_Click(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles feaCheckedListBox1.MouseClick
+    Private Sub feaCheckedListBox1_MouseClick(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles feaCheckedListBox1.MouseClick
         ' IndexFromPoint is -1 when the click is on no item, such as below the last one, which
         ' toggles nothing. In that case no Case matches, and only the label is redrawn.
         CalcSpace(feaCheckedListBox1.IndexFromPoint(e.Location))
@@ -149,7 +149,7 @@ Public Class ucFeatures
         feaCheckedListBox1.Items(7) = FFXIResource.FINALFANTASYXISEEKERS
     End Sub
 
-    Private Sub feaCheckedListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles feaCheckedListBox1.MouseDoubleClick
+    Private Sub feaCheckedListBox1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As MouseEventArgs) Handles feaCheckedListBox1.MouseDoubleClick
         CalcSpaceOnDoubleClick(feaCheckedListBox1.IndexFromPoint(e.Location))
     End Sub
     Public Sub CalcSpaceOnDoubleClick(ByVal idx)

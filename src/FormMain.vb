@@ -21,7 +21,7 @@ Public Class FormMain
         canButton.Text = My.Resources.FFXIResource.CANCELBUTTON
         backButton.Text = My.Resources.FFXIResource.BACKBUTTON
 
-        ' The back button has no functionality for the Final Fanatsy XI setup
+        ' The back button has no functionality for the Final Fantasy XI setup
 
         backButton.Visible = False
 
@@ -73,7 +73,6 @@ Public Class FormMain
             currUC.Tag = tempUC
 
             Me.Controls.Add(currUC)
-            Me.Controls.Add(currUC)
             currUC.Show()
             NextButton.Text = My.Resources.FFXIResource.NEXTBUTTON
             ' Navigation stays disabled while installers run. ShowFinish re-enables only Next.
@@ -104,7 +103,6 @@ Public Class FormMain
 
                 currUC.Tag = tempUC
 
-                Me.Controls.Add(currUC)
                 Me.Controls.Add(currUC)
                 currUC.Show()
 
@@ -146,68 +144,64 @@ Public Class FormMain
 
     Public Function WhatIsChecked() As Integer
 
-        Dim x As ucFeatures = CType(currUC, ucFeatures)
+        Dim features As ucFeatures = CType(currUC, ucFeatures)
 
-        Dim strCheckString As String = String.Empty
-
-        Dim myNum As Integer = 0
+        Dim checkedIndex As Integer = 0
 
 
         ' CheckedIndices come in ascending order, so installers run in list order and DirectX goes
         ' first when chosen.
-        For Each myNum In x.feaCheckedListBox1.CheckedIndices
+        For Each checkedIndex In features.feaCheckedListBox1.CheckedIndices
 
-            strCheckString = strCheckString & myNum.ToString & " - "
-
-            Select Case myNum.ToString
+            Select Case checkedIndex
 
                 ' Each list index maps to one installer path. The item order in feaCheckedListBox1
                 ' must match these cases and the indexes in SetCheckBoxes.
-                Case "0"
+                Case 0
 
                     ' If its DirectX
 
                     arrFeatureList.Add("\extracted\redist\Directx81\dxsetup.exe")
 
-                Case "1"
+                Case 1
 
-                    'If its think its PlayOnline or Memory
+                    ' If its PlayOnline Viewer
 
                     arrFeatureList.Add("\extracted\PlayOnline\setup.exe")
 
-                Case "2"
+                Case 2
 
                     ' If its FFXI us version
 
                     arrFeatureList.Add("\extracted\INST1\setup.exe")
 
-                Case "3"
+                Case 3
 
-                    ' If its FFXI French version
+                    ' If its FFXI: Rise of Zilart
 
                     arrFeatureList.Add("\extracted\INST2\setup.exe")
 
-                Case "4"
+                Case 4
 
-                    ' If its FFXI FFXI German version
+                    ' If its FFXI: Chains of Promathia
 
                     arrFeatureList.Add("\extracted\INST3\setup.exe")
 
-                Case "5"
+                Case 5
 
-                    ' If its FFXI Us version
+                    ' If its FFXI: Treasures of Aht Urhgan
 
                     arrFeatureList.Add("\extracted\INST4\setup.exe")
 
-                Case "6"
+                Case 6
 
-                    ' If its FFXI Us version
+                    ' If its FFXI: Wings of the Goddess
 
                     arrFeatureList.Add("\extracted\INST5\setup.exe")
 
-                Case "7"
+                Case 7
 
-                    ' If its FFXI Us version
+                    ' If its FFXI: Seekers of Adoulin
 
                     arrFeatureList.Add("\extracted\INST6\setup.exe")
 
@@ -294,7 +288,7 @@ Public Class FormMain
     Public Sub SetCheckBoxes()
 
        
-        Dim myTempUCList As ucFeatures = CType(currUC, ucFeatures)
+        Dim features As ucFeatures = CType(currUC, ucFeatures)
 
 
         Dim sFolder As String
@@ -307,8 +301,8 @@ Public Class FormMain
 
         If rGKey Is Nothing Then
             ' Set the checkbox to be checked if the directory doesn't exist.
-            myTempUCList.CalcSpace(0)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(0, True)
+            features.CalcSpace(0)
+            features.feaCheckedListBox1.SetItemChecked(0, True)
 
         Else
             rGKey.Close()
@@ -317,44 +311,44 @@ Public Class FormMain
 
         'See if the program files has PlayOnline Viewer
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\PlayOnlineViewer\pol.exe") Then
-            myTempUCList.CalcSpace(1)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(1, True)
+            features.CalcSpace(1)
+            features.feaCheckedListBox1.SetItemChecked(1, True)
         End If
 
         'See if the program files has FFXI US
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\FINAL FANTASY XI\ftable.dat") Then
-            myTempUCList.CalcSpace(2)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(2, True)
+            features.CalcSpace(2)
+            features.feaCheckedListBox1.SetItemChecked(2, True)
         End If
 
-        'See if the program files has FFXI French
+        'See if the program files has FFXI: Rise of Zilart
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\FINAL FANTASY XI\ROM2\FTABLE2.DAT") Then
-            myTempUCList.CalcSpace(3)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(3, True)
+            features.CalcSpace(3)
+            features.feaCheckedListBox1.SetItemChecked(3, True)
         End If
 
-        'See if the program files has FFXI German
+        'See if the program files has FFXI: Chains of Promathia
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\FINAL FANTASY XI\ROM3\FTABLE3.DAT") Then
-            myTempUCList.CalcSpace(4)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(4, True)
+            features.CalcSpace(4)
+            features.feaCheckedListBox1.SetItemChecked(4, True)
         End If
 
-        'See if the program files has FFXI USVersion
+        'See if the program files has FFXI: Treasures of Aht Urhgan
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\FINAL FANTASY XI\ROM4\FTABLE4.DAT") Then
-            myTempUCList.CalcSpace(5)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(5, True)
+            features.CalcSpace(5)
+            features.feaCheckedListBox1.SetItemChecked(5, True)
         End If
 
-        'See if the program files has FFXI USVersion
+        'See if the program files has FFXI: Wings of the Goddess
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\FINAL FANTASY XI\ROM5\FTABLE5.DAT") Then
-            myTempUCList.CalcSpace(6)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(6, True)
+            features.CalcSpace(6)
+            features.feaCheckedListBox1.SetItemChecked(6, True)
         End If
 
-        'See if the program files has FFXI Japanese
+        'See if the program files has FFXI: Seekers of Adoulin
         If Not System.IO.File.Exists(sFolder + "\PlayOnline\LanriTix\FINAL FANTASY XI\ROM9\FTABLE9.DAT") Then
-            myTempUCList.CalcSpace(7)
-            myTempUCList.feaCheckedListBox1.SetItemChecked(7, True)
+            features.CalcSpace(7)
+            features.feaCheckedListBox1.SetItemChecked(7, True)
         End If
 
     End Sub
@@ -385,7 +379,7 @@ Public Class FormMain
 
     Private Sub CleanupWorkFolder()
 
-        Dim CurrDirectory As String = Application.StartupPath
+        Dim exeFolder As String = Application.StartupPath
         ' Release the process handle before deleting the folders it ran from.
         If Not Me.Process1 Is Nothing Then
             Me.Process1.Dispose()
@@ -395,17 +389,17 @@ Public Class FormMain
 
         ' Move the working directory to the exe folder, which is not inside any folder deleted
         ' below.
-        Environment.CurrentDirectory = CurrDirectory
+        Environment.CurrentDirectory = exeFolder
 
         ' A delete that fails, for a folder that is missing or locked, is skipped, and the deletes
         ' after it still run.
         On Error Resume Next
-        System.IO.Directory.Delete(CurrDirectory + "\de-DE", True)
-        System.IO.Directory.Delete(CurrDirectory + "\en-GB", True)
-        System.IO.Directory.Delete(CurrDirectory + "\fr-CA", True)
-        System.IO.Directory.Delete(CurrDirectory + "\fr-FR", True)
-        System.IO.Directory.Delete(CurrDirectory + "\ja-JP", True)
-        System.IO.Directory.Delete(CurrDirectory + "\extracted", True)
+        System.IO.Directory.Delete(exeFolder + "\de-DE", True)
+        System.IO.Directory.Delete(exeFolder + "\en-GB", True)
+        System.IO.Directory.Delete(exeFolder + "\fr-CA", True)
+        System.IO.Directory.Delete(exeFolder + "\fr-FR", True)
+        System.IO.Directory.Delete(exeFolder + "\ja-JP", True)
+        System.IO.Directory.Delete(exeFolder + "\extracted", True)
 
 
     End Sub

@@ -123,10 +123,6 @@ Public Class ucFeatures
         If totalBytes = 0 Then
             feaLabel5.Text = FFXIResource.FEATURESLABEL5 + " 0KB"
         End If
-
-        If feaLabel5.Text.ToLower = "false" Then
-            feaLabel5.Text = FFXIResource.FEATURESLABEL5 + " 0KB"
-        End If
     End Sub
 
     ''' <summary>
@@ -225,11 +221,6 @@ Public Class ucFeatures
         End If
 
         If totalBytes = 0 Then
-            feaLabel5.Text = (feaLabel5.Text = FFXIResource.FEATURESLABEL5 + " 0KB")
-        End If
-        ' A Boolean stored in Text becomes "False" or "True". A "False" text is replaced with the
-        ' 0KB label.
-        If feaLabel5.Text.ToLower = "false" Then
             feaLabel5.Text = FFXIResource.FEATURESLABEL5 + " 0KB"
         End If
     End Sub
